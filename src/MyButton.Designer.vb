@@ -1,0 +1,48 @@
+Imports System.ComponentModel
+
+Partial Public Class MyButton
+    Inherits System.Windows.Forms.UserControl
+
+#Region " Windows Form Designer generated code "
+
+    'UserControl overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(24, 40)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(136, 24)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Label1"
+        '
+        'MyButton
+        '
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1})
+        Me.Name = "MyButton"
+        Me.Size = New System.Drawing.Size(184, 104)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+#End Region
+
+End Class
