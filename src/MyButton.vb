@@ -13,14 +13,11 @@ Public Class MyButton
 
     'Change the usercontrol to the name button
 
-    Private mMyProperty As Object
+    Private mMyProperty As String
 
-    ''' <summary>
-    ''' Kept in an Object field, so Get converts with CStr; unset, it returns Nothing.
-    ''' </summary>
     Public Property MyProperty() As String
         Get
-            MyProperty = CStr(mMyProperty)
+            MyProperty = mMyProperty
         End Get
         Set(ByVal Value As String)
 
