@@ -25,7 +25,7 @@ Partial Public Class UserControl1
         '
         'UserControl1
         '
-        Components = New Container()
+        components = New Container()
 
     End Sub
 
